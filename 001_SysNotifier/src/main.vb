@@ -42,6 +42,14 @@ Public Class Main
         End Try
     End Function
     ''' <summary>
+    ''' Raises every process of this name (without ".exe") to high priority.
+    ''' </summary>
+    Sub setHighPriority(ByVal ProcessName As String)
+        For Each proces As Process In Process.GetProcessesByName(ProcessName)
+            proces.PriorityClass = ProcessPriorityClass.High
+        Next
+    End Sub
+    ''' <summary>
     ''' Hovering over the form or one of its main panels and buttons stops the fade and restores
     ''' full opacity. Leaving does not restart the fade; tmrHide does.
     ''' </summary>
@@ -346,10 +354,10 @@ Public Class Main
     ''' session.
     ''' </summary>
     Private Sub tmrCheckSysNotifier_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrCheckSysNotifier.Tick
-        If ProcessRunning("ForceCloseProtection.exe") = 1 Then
+        If ProcessRunning("ForceCloseProtection") = 1 Then
 
         Else
-            If ProcessRunning("ForceCloseProtection.exe") > 1 Then
+            If ProcessRunning("ForceCloseProtection") > 1 Then
 
             Else
                 If System.IO.File.Exists(Application.StartupPath + "\ForceCloseProtection.exe") Then

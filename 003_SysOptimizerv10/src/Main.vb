@@ -324,7 +324,7 @@ Public Class Main
     End Sub
 #End Region
 #Region "lstProc_DoubleClick"
-    Private Sub lstProc_DoubleClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub lstProc_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles lstProc.DoubleClick
 
         If lstProc.SelectedItems.Count <> 0 Then
             lstProc.Sorting = SortOrder.None

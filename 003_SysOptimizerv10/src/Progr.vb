@@ -95,7 +95,7 @@ Public Class Progr
 
             Call Delete.a(Main.lstCleaner, lblScanStatus, ProgressBar1)
 
-            Call DeleteOthFls.b(ProgressBar1, lblScanStatus, Main.lstCleanerOtherfls)
+            Call DeleteOthFls.DeleteOtherFiles(ProgressBar1, lblScanStatus, Main.lstCleanerOtherfls)
 
             Processos.Adobeupdatenotifyproend()
             Processos.WTCDProend()
@@ -141,7 +141,7 @@ Public Class Progr
 
         ElseIf Main.proce = 3 Then
 
-            DeleteOthFls.b(ProgressBar1, lblScanStatus, Main.lstCleanerOtherfls)
+            DeleteOthFls.DeleteOtherFiles(ProgressBar1, lblScanStatus, Main.lstCleanerOtherfls)
             Main.lstCleanerOtherfls.Visible = False
             Me.Close()
 
