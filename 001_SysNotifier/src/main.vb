@@ -90,7 +90,6 @@ Public Class Main
             SlowToolStripMenuItem.Checked = False
         End If
         tmrLiveTuner.Enabled = True
-        lblTimToOptini.Text = My.Settings.timetoopt
     End Sub
 
     ''' <summary>

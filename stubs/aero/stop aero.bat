@@ -1,0 +1,4 @@
+#!/bin/sh
+# Stand-in for the batch file that turns Windows desktop composition (Aero) off during a game
+# boost: records the state it sets in the stand-in log ($STANDIN_LOG, else ~/standin.log).
+echo "aero off" >> "${STANDIN_LOG:-$HOME/standin.log}"

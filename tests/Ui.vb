@@ -1,0 +1,120 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' What the tests share: the program folder, a sandbox standing in for the user's folders, and ways
+''' to drive windows as a user and their timers would.
+''' </summary>
+Friend Module Ui
+    ReadOnly Property Folder As String = Application.StartupPath
+    ReadOnly Property Sandbox As String = MakeSandbox()
+    ReadOnly Property StandInLog As String = Path.Combine(Sandbox, "standin.log")
+
+    'The user's data, settings, temp folder and system drive all lie in the sandbox
+    Private Function MakeSandbox() As String
+        Dim root As String = Path.Combine(Path.GetTempPath(), "sysoptimizer-tests-" & Process.GetCurrentProcess().Id)
+        For Each name As String In {"XDG_DATA_HOME", "XDG_CONFIG_HOME", "TMPDIR", "SystemDrive"}
+            Directory.CreateDirectory(Path.Combine(root, name))
+            Environment.SetEnvironmentVariable(name, Path.Combine(root, name))
+        Next
+        Environment.SetEnvironmentVariable("STANDIN_LOG", Path.Combine(root, "standin.log"))
+        'As README's start command: programs started by path with a backslash find their assemblies
+        Environment.SetEnvironmentVariable("MONO_PATH", Application.StartupPath)
+        Return root
+    End Function
+
+    Function LocalData(ParamArray parts() As String) As String
+        Return MakeFile(Path.Combine(Sandbox, "XDG_DATA_HOME", Path.Combine(parts)))
+    End Function
+
+    Function RoamingData(ParamArray parts() As String) As String
+        Return MakeFile(Path.Combine(Sandbox, "XDG_CONFIG_HOME", Path.Combine(parts)))
+    End Function
+
+    ''' <summary>Makes a file of 2048 bytes (2 KB) and its folder.</summary>
+    Function MakeFile(ByVal name As String) As String
+        Directory.CreateDirectory(Path.GetDirectoryName(name))
+        File.WriteAllBytes(name, New Byte(2047) {})
+        Return name
+    End Function
+
+    Function Logged() As String
+        Return If(File.Exists(StandInLog), File.ReadAllText(StandInLog), "")
+    End Function
+
+    ''' <summary>Pumps messages until done() holds or the seconds run out.</summary>
+    Function WaitFor(ByVal done As Func(Of Boolean), Optional ByVal seconds As Integer = 10) As Boolean
+        Dim limit As Date = Date.Now.AddSeconds(seconds)
+        While Not done() AndAlso Date.Now < limit
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+        Return done()
+    End Function
+
+    ''' <summary>Runs action, answering every modal dialog it opens; returns the dialogs' titles.</summary>
+    Function Answering(ByVal answer As DialogResult, ByVal action As Action) As List(Of String)
+        Dim titles As New List(Of String)
+        Using timer As New Timer With {.Interval = 200}
+            AddHandler timer.Tick, Sub()
+                                       For Each dialog As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList()
+                                           titles.Add(dialog.Text)
+                                           dialog.DialogResult = answer
+                                       Next
+                                   End Sub
+            timer.Start()
+            action()
+        End Using
+        Return titles
+    End Function
+
+    ''' <summary>Calls a form's private handler as its timer or control raises it.</summary>
+    Sub Raise(ByVal target As Object, ByVal handler As String)
+        target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(target, New Object() {Nothing, Nothing})
+    End Sub
+
+    ''' <summary>A native program under the given file name (a copy of sleep), as Windows would name it.</summary>
+    Function StartNamed(ByVal fileName As String) As Process
+        Dim program As String = Path.Combine(Sandbox, fileName)
+        If Not File.Exists(program) Then CopyProgram("/bin/sleep", program)
+        Return Process.Start(program, "60")
+    End Function
+
+    Sub CopyProgram(ByVal source As String, ByVal target As String)
+        File.Copy(source, target, True)
+        Process.Start("chmod", "+x """ & target & """").WaitForExit()
+    End Sub
+
+    ''' <summary>A script that records its start in the stand-in log, then runs as the given program.</summary>
+    Sub MakeRecordingScript(ByVal script As String, ByVal thenRun As String)
+        File.WriteAllText(script, "#!/bin/sh" & vbLf & "echo started " & Path.GetFileName(script) & " >> """ & StandInLog & """" & vbLf & thenRun & vbLf)
+        Process.Start("chmod", "+x """ & script & """").WaitForExit()
+    End Sub
+
+    Function Running(ByVal name As String) As Integer
+        Return Process.GetProcessesByName(name).Length
+    End Function
+
+    ''' <summary>Ends every process whose command line names the program (mono runs .exe programs).</summary>
+    Sub EndProgram(ByVal program As String)
+        For Each pid As String In Directory.GetDirectories("/proc").Select(AddressOf Path.GetFileName).Where(Function(p) p.All(AddressOf Char.IsDigit))
+            Try
+                If File.ReadAllText("/proc/" & pid & "/cmdline").Contains(program) AndAlso CInt(pid) <> Process.GetCurrentProcess().Id Then Process.GetProcessById(CInt(pid)).Kill()
+            Catch ex As Exception
+            End Try
+        Next
+    End Sub
+
+    Function ProgramRunning(ByVal program As String) As Boolean
+        Return Directory.GetDirectories("/proc").Any(Function(p) File.Exists(p & "/cmdline") AndAlso ReadCommandLine(p).Contains(program))
+    End Function
+
+    Private Function ReadCommandLine(ByVal processFolder As String) As String
+        Try
+            Return File.ReadAllText(processFolder & "/cmdline")
+        Catch ex As Exception
+            Return ""
+        End Try
+    End Function
+End Module
