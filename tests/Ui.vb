@@ -11,16 +11,21 @@ Friend Module Ui
     ReadOnly Property Sandbox As String = MakeSandbox()
     ReadOnly Property StandInLog As String = Path.Combine(Sandbox, "standin.log")
 
-    'The user's data, settings, temp folder and system drive all lie in the sandbox
+    'The user's data, settings and system drive lie in the sandbox; test.runsettings gives the
+    'tests a temp folder of their own there, which the optimizer's clean empties
     Private Function MakeSandbox() As String
-        Dim root As String = Path.Combine(Path.GetTempPath(), "sysoptimizer-tests-" & Process.GetCurrentProcess().Id)
-        For Each name As String In {"XDG_DATA_HOME", "XDG_CONFIG_HOME", "TMPDIR", "SystemDrive"}
+        Dim root As String = Path.GetDirectoryName(Path.GetDirectoryName(Path.GetTempPath()))
+        If Path.GetFileName(root) <> "sysoptimizer-tests" Then Throw New InvalidOperationException("Run the tests with test.runsettings: the temp folder is " & Path.GetTempPath())
+        For Each name As String In {"XDG_DATA_HOME", "XDG_CONFIG_HOME", "SystemDrive", "alone"}
+            If Directory.Exists(Path.Combine(root, name)) Then Directory.Delete(Path.Combine(root, name), True)
             Directory.CreateDirectory(Path.Combine(root, name))
-            Environment.SetEnvironmentVariable(name, Path.Combine(root, name))
+            If name <> "alone" Then Environment.SetEnvironmentVariable(name, Path.Combine(root, name))
         Next
+        File.Delete(Path.Combine(root, "standin.log"))
         Environment.SetEnvironmentVariable("STANDIN_LOG", Path.Combine(root, "standin.log"))
         'As README's start command: programs started by path with a backslash find their assemblies
         Environment.SetEnvironmentVariable("MONO_PATH", Application.StartupPath)
+        Environment.SetEnvironmentVariable("PATH", Path.Combine(Application.StartupPath, "..", "stubs", "bin") & ":" & Environment.GetEnvironmentVariable("PATH"))
         Return root
     End Function
 
@@ -32,10 +37,10 @@ Friend Module Ui
         Return MakeFile(Path.Combine(Sandbox, "XDG_CONFIG_HOME", Path.Combine(parts)))
     End Function
 
-    ''' <summary>Makes a file of 2048 bytes (2 KB) and its folder.</summary>
-    Function MakeFile(ByVal name As String) As String
+    ''' <summary>Makes a file of 2 KB (or the KB given) and its folder.</summary>
+    Function MakeFile(ByVal name As String, Optional ByVal kb As Integer = 2) As String
         Directory.CreateDirectory(Path.GetDirectoryName(name))
-        File.WriteAllBytes(name, New Byte(2047) {})
+        File.WriteAllBytes(name, New Byte(kb * 1024 - 1) {})
         Return name
     End Function
 

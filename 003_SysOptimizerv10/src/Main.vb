@@ -60,12 +60,13 @@ Public Class Main
 #End Region
 #Region "EmptyRecyleBin"
     ''' <summary>
-    ''' A Nothing root path empties the bin on all drives. No confirmation or sound is requested,
-    ''' but the progress UI may still appear because SHERB_NOPROGRESSUI is not passed.
+    ''' An empty root path empties the bin on all drives (Mono cannot marshal Nothing here). No
+    ''' confirmation or sound is requested, but the progress UI may still appear because
+    ''' SHERB_NOPROGRESSUI is not passed.
     ''' </summary>
     Public Sub EmptyRecycleBin()
         SHEmptyRecycleBin(Me.Handle.ToInt32, _
-                          Nothing, _
+                          "", _
                           SHERB_NOCONFIRMATION Or SHERB_NOSOUND)
         ' Refreshes the desktop bin icon after emptying.
         SHUpdateRecycleBinIcon()
