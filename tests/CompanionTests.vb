@@ -8,6 +8,7 @@ Public Class CompanionTests
     Private ReadOnly made As New List(Of String)
 
     Public Sub New()
+        FreshSandbox()
         Make("RunNot.txt")
         companion = New Main()
     End Sub

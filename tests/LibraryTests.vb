@@ -3,7 +3,7 @@ Imports Functiod
 ''' <summary>The library (002_Functiod): the path look-ups, the list fillers and the removals.</summary>
 Public Class LibraryTests
     Public Sub New()
-        Assert.True(Directory.Exists(Sandbox))
+        FreshSandbox()
     End Sub
 
     <Fact>

@@ -7,10 +7,13 @@ Public Class OptimizerTests
 
     Private Const Uninstall As String = "SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall\SampleProgram"
     Private ReadOnly window As Main = Sys_Optimizer_v1._0.My.MyProject.Forms.Main
-    Private ReadOnly chrome As String = LocalData("Google", "Chrome", "User Data", "Default", "Cache", "data_1")
-    Private ReadOnly temp As String = MakeFile(Path.Combine(Path.GetTempPath(), "setup.tmp"))
+    Private ReadOnly chrome As String
+    Private ReadOnly temp As String
 
     Public Sub New()
+        FreshSandbox()
+        chrome = LocalData("Google", "Chrome", "User Data", "Default", "Cache", "data_1")
+        temp = MakeFile(Path.Combine(Path.GetTempPath(), "setup.tmp"))
         window.Show()
         Assert.True(WaitFor(Function() Not window.lblLodNot.Visible))
     End Sub

@@ -16,18 +16,27 @@ Friend Module Ui
     Private Function MakeSandbox() As String
         Dim root As String = Path.GetDirectoryName(Path.GetDirectoryName(Path.GetTempPath()))
         If Path.GetFileName(root) <> "sysoptimizer-tests" Then Throw New InvalidOperationException("Run the tests with test.runsettings: the temp folder is " & Path.GetTempPath())
-        For Each name As String In {"XDG_DATA_HOME", "XDG_CONFIG_HOME", "SystemDrive", "alone"}
-            If Directory.Exists(Path.Combine(root, name)) Then Directory.Delete(Path.Combine(root, name), True)
-            Directory.CreateDirectory(Path.Combine(root, name))
-            If name <> "alone" Then Environment.SetEnvironmentVariable(name, Path.Combine(root, name))
+        For Each name As String In {"XDG_DATA_HOME", "XDG_CONFIG_HOME", "SystemDrive"}
+            Environment.SetEnvironmentVariable(name, Path.Combine(root, name))
         Next
-        File.Delete(Path.Combine(root, "standin.log"))
         Environment.SetEnvironmentVariable("STANDIN_LOG", Path.Combine(root, "standin.log"))
         'As README's start command: programs started by path with a backslash find their assemblies
         Environment.SetEnvironmentVariable("MONO_PATH", Application.StartupPath)
         Environment.SetEnvironmentVariable("PATH", Path.Combine(Application.StartupPath, "..", "stubs", "bin") & ":" & Environment.GetEnvironmentVariable("PATH"))
         Return root
     End Function
+
+    ''' <summary>Each test starts with empty user folders, and no program an earlier one left running.</summary>
+    Sub FreshSandbox()
+        EndProgram(Sandbox)
+        For Each name As String In Directory.GetFiles(Sandbox)
+            File.Delete(name)
+        Next
+        For Each name As String In {"XDG_DATA_HOME", "XDG_CONFIG_HOME", "SystemDrive", "alone"}
+            If Directory.Exists(Path.Combine(Sandbox, name)) Then Directory.Delete(Path.Combine(Sandbox, name), True)
+            Directory.CreateDirectory(Path.Combine(Sandbox, name))
+        Next
+    End Sub
 
     Function LocalData(ParamArray parts() As String) As String
         Return MakeFile(Path.Combine(Sandbox, "XDG_DATA_HOME", Path.Combine(parts)))
