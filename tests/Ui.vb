@@ -29,7 +29,7 @@ Friend Module Ui
     ''' <summary>Each test starts with empty user folders, and no program an earlier one left running.</summary>
     Sub FreshSandbox()
         EndProgram(Sandbox)
-        For Each name As String In Directory.GetFiles(Sandbox)
+        For Each name As String In Directory.GetFiles(Sandbox).Concat(Directory.GetFiles(Path.GetTempPath(), "*", SearchOption.AllDirectories))
             File.Delete(name)
         Next
         For Each name As String In {"XDG_DATA_HOME", "XDG_CONFIG_HOME", "SystemDrive", "alone"}

@@ -49,7 +49,8 @@ Friend Module FileLists
 
     ''' <summary>
     ''' Files of a location matching any of the ";"-separated patterns; a file location is itself.
-    ''' Sub-folders are searched when recursive, except linked ones.
+    ''' Sub-folders are searched when recursive, except linked ones; a folder that cannot be read, or
+    ''' that vanishes meanwhile (as in a temp folder), is passed over.
     ''' </summary>
     Function Find(ByVal location As String, Optional ByVal pattern As String = "*", Optional ByVal recursive As Boolean = True) As List(Of String)
         Dim found As New List(Of String)
@@ -66,6 +67,7 @@ Friend Module FileLists
                     Next
                 End If
             Catch ex As UnauthorizedAccessException
+            Catch ex As IOException
             End Try
         End If
         Return found
