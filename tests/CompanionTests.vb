@@ -46,8 +46,13 @@ Public Class CompanionTests
         Next
         Dim started As Process = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(alone, "SysNotifier.exe") & """") With {.UseShellExecute = False})
         Dim search As Process = Process.Start(New ProcessStartInfo("xdotool", "search --sync --name ^Information$ key --window %1 Return") With {.UseShellExecute = False})
-        Assert.True(search.WaitForExit(30000))
-        Assert.True(started.WaitForExit(10000))
+        Try
+            Assert.True(search.WaitForExit(30000))
+            Assert.True(started.WaitForExit(10000))
+        Finally
+            If Not search.HasExited Then search.Kill()
+            If Not started.HasExited Then started.Kill()
+        End Try
     End Sub
 
     <Fact>
