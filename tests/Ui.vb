@@ -97,38 +97,45 @@ Friend Module Ui
 
     Sub CopyProgram(ByVal source As String, ByVal target As String)
         File.Copy(source, target, True)
-        Process.Start("chmod", "+x """ & target & """").WaitForExit()
+        MakeExecutable(target)
     End Sub
 
-    ''' <summary>A script that records its start in the stand-in log, then runs as the given program.</summary>
+    ''' <summary>A script that records its start in the stand-in log, then runs the command given.</summary>
     Sub MakeRecordingScript(ByVal script As String, ByVal thenRun As String)
         File.WriteAllText(script, "#!/bin/sh" & vbLf & "echo started " & Path.GetFileName(script) & " >> """ & StandInLog & """" & vbLf & thenRun & vbLf)
-        Process.Start("chmod", "+x """ & script & """").WaitForExit()
+        MakeExecutable(script)
+    End Sub
+
+    Private Sub MakeExecutable(ByVal file As String)
+        Process.Start("chmod", "+x """ & file & """").WaitForExit()
     End Sub
 
     Function Running(ByVal name As String) As Integer
         Return Process.GetProcessesByName(name).Length
     End Function
 
-    ''' <summary>Ends every process whose command line names the program (mono runs .exe programs).</summary>
-    Sub EndProgram(ByVal program As String)
+    ''' <summary>The other processes whose command line names the program (mono runs .exe programs).</summary>
+    Private Function ProgramIds(ByVal program As String) As List(Of Integer)
+        Dim found As New List(Of Integer)
         For Each pid As String In Directory.GetDirectories("/proc").Select(AddressOf Path.GetFileName).Where(Function(p) p.All(AddressOf Char.IsDigit))
             Try
-                If File.ReadAllText("/proc/" & pid & "/cmdline").Contains(program) AndAlso CInt(pid) <> Process.GetCurrentProcess().Id Then Process.GetProcessById(CInt(pid)).Kill()
+                If File.ReadAllText("/proc/" & pid & "/cmdline").Contains(program) AndAlso CInt(pid) <> Process.GetCurrentProcess().Id Then found.Add(CInt(pid))
+            Catch ex As Exception
+            End Try
+        Next
+        Return found
+    End Function
+
+    Function ProgramRunning(ByVal program As String) As Boolean
+        Return ProgramIds(program).Any()
+    End Function
+
+    Sub EndProgram(ByVal program As String)
+        For Each pid As Integer In ProgramIds(program)
+            Try
+                Process.GetProcessById(pid).Kill()
             Catch ex As Exception
             End Try
         Next
     End Sub
-
-    Function ProgramRunning(ByVal program As String) As Boolean
-        Return Directory.GetDirectories("/proc").Any(Function(p) File.Exists(p & "/cmdline") AndAlso ReadCommandLine(p).Contains(program))
-    End Function
-
-    Private Function ReadCommandLine(ByVal processFolder As String) As String
-        Try
-            Return File.ReadAllText(processFolder & "/cmdline")
-        Catch ex As Exception
-            Return ""
-        End Try
-    End Function
 End Module
