@@ -13,7 +13,12 @@ Namespace Global.Processes
         Public Shared Sub EnumerateProcess(ByVal list As ListView, ByVal icons As ImageList)
             list.Items.Clear()
             For Each running As Process In Process.GetProcesses()
-                Dim item As New ListViewItem(New String() {running.ProcessName, running.Id, Math.Round(running.WorkingSet64 / 1024) & " KB", running.Threads.Count, ""})
+                Dim item As ListViewItem
+                Try
+                    item = New ListViewItem(New String() {running.ProcessName, running.Id, Math.Round(running.WorkingSet64 / 1024) & " KB", running.Threads.Count, ""})
+                Catch ex As Exception
+                    Continue For 'ended since the list was taken
+                End Try
                 Try
                     item.SubItems(4).Text = running.StartTime.ToString
                     Dim program As String = running.MainModule.FileName
@@ -69,15 +74,21 @@ Namespace Global.Processes
         'Name, ID, Memory (KB) of every process of that name
         Private Shared Sub ListUnwanted(ByVal list As ListView, ByVal name As String)
             For Each running As Process In Process.GetProcessesByName(name)
-                list.Items.Add(New ListViewItem(New String() {running.ProcessName, running.Id, Math.Round(running.WorkingSet64 / 1024)}))
-                proc += 1
+                Try
+                    list.Items.Add(New ListViewItem(New String() {running.ProcessName, running.Id, Math.Round(running.WorkingSet64 / 1024)}))
+                    proc += 1
+                Catch ex As Exception 'ended before it was read
+                End Try
             Next
         End Sub
 
         Private Shared Sub EndAll(ByVal name As String)
             For Each running As Process In Process.GetProcessesByName(name)
-                running.Kill()
-                running.WaitForExit(2000)
+                Try
+                    running.Kill()
+                    running.WaitForExit(2000)
+                Catch ex As Exception 'ended before it was killed
+                End Try
             Next
         End Sub
     End Class
