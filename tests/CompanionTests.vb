@@ -105,12 +105,15 @@ Public Class CompanionTests
 
     <Fact>
     Public Sub N5_EndsAndReportsTheProcessesOfTheKillList()
-        Dim victim As Process = StartNamed("victim.exe")
         Make("Proc\victim.exe.xml")
-        Shown()
-        Raise(companion, "bgwrkrLiveTuner_DoWork")
-        Assert.True(victim.WaitForExit(5000))
-        Assert.EndsWith(" AT " & victim.Id & " ID  Killed", companion.RTBMesages.Text)
+        Shown().bttnClose.PerformClick()
+        For Each time As Integer In {1, 2}
+            Dim victim As Process = StartNamed("victim.exe")
+            Assert.True(WaitFor(Function() victim.HasExited, 15))
+            Assert.True(WaitFor(Function() companion.Visible))
+            Assert.EndsWith(" AT " & victim.Id & " ID  Killed", companion.RTBMesages.Text)
+            companion.bttnClose.PerformClick()
+        Next
     End Sub
 
     <Fact>

@@ -203,19 +203,22 @@ Public Class Main
                                             Dim proces As Process = Process.GetProcessById(prid)
                                             proces.Kill()
                                             stLiveTun(execp + " AT " & prid & " ID " & " Killed")
-                                            SysNoti.Icon = My.Resources.Notty_Info
-                                            panLiveTune.Visible = True
-                                            bttnRedBrain.BackColor = Color.Transparent
-                                            bttnRedBrain.FlatAppearance.MouseDownBackColor = Color.Transparent
-                                            bttnRedBrain.FlatAppearance.MouseOverBackColor = Color.Transparent
-                                            bttnRedBrain.FlatAppearance.BorderColor = Color.DarkGray
-                                            panRedBrain.Visible = False
-                                            bttnLiveTuner.BackColor = Color.Gray
-                                            bttnLiveTuner.FlatAppearance.MouseDownBackColor = Color.Gray
-                                            bttnLiveTuner.FlatAppearance.MouseOverBackColor = Color.Gray
-                                            bttnLiveTuner.FlatAppearance.BorderColor = Color.Gray
-                                            Me.Opacity = 1
-                                            Me.Show()
+                                            ' Form changes run on the UI thread, as in stLiveTun.
+                                            Me.Invoke(New MethodInvoker(Sub()
+                                                SysNoti.Icon = My.Resources.Notty_Info
+                                                panLiveTune.Visible = True
+                                                bttnRedBrain.BackColor = Color.Transparent
+                                                bttnRedBrain.FlatAppearance.MouseDownBackColor = Color.Transparent
+                                                bttnRedBrain.FlatAppearance.MouseOverBackColor = Color.Transparent
+                                                bttnRedBrain.FlatAppearance.BorderColor = Color.DarkGray
+                                                panRedBrain.Visible = False
+                                                bttnLiveTuner.BackColor = Color.Gray
+                                                bttnLiveTuner.FlatAppearance.MouseDownBackColor = Color.Gray
+                                                bttnLiveTuner.FlatAppearance.MouseOverBackColor = Color.Gray
+                                                bttnLiveTuner.FlatAppearance.BorderColor = Color.Gray
+                                                Me.Opacity = 1
+                                                Me.Show()
+                                            End Sub))
 
                                         Catch ex As System.Exception
                                             MsgBox("Sorry Process Cannot be ended", MsgBoxStyle.Critical, "Prompt")

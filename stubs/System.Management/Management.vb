@@ -66,6 +66,12 @@ Namespace System.Management
         Private Shared Function Processes() As ManagementObjectCollection
             Dim found As New ManagementObjectCollection()
             For Each running As Process In Process.GetProcesses()
+                Dim name As String
+                Try
+                    name = running.ProcessName
+                Catch ex As InvalidOperationException
+                    Continue For 'ended during the query: WMI lists only the processes that exist
+                End Try
                 Dim path As String = Nothing
                 Try
                     path = running.MainModule.FileName
@@ -78,7 +84,7 @@ Namespace System.Management
                 End Try
                 Dim item As New ManagementObject()
                 item("ProcessId") = running.Id
-                item("Caption") = If(String.IsNullOrEmpty(path), running.ProcessName, IO.Path.GetFileName(path))
+                item("Caption") = If(String.IsNullOrEmpty(path), name, IO.Path.GetFileName(path))
                 item("ExecutablePath") = If(path IsNot Nothing AndAlso IO.Path.IsPathRooted(path), path, Nothing)
                 found.Add(item)
             Next
