@@ -182,6 +182,19 @@ Public Class OptimizerTests
     End Sub
 
     <Fact>
+    Public Sub O11_OpenFilePathOpensTheFolderOfTheSelectedFileOnBothLists()
+        Assert.Empty(Run(AddressOf window.ScanToolStripMenuItem.PerformClick))
+        For Each list As ListView In {window.lstCleaner, window.lstCleanerOtherfls}
+            Dim row As ListViewItem = list.Items(0)
+            row.Selected = True
+            list.ContextMenuStrip.Show(list, Drawing.Point.Empty)
+            list.ContextMenuStrip.Items(0).PerformClick()
+            Assert.True(WaitFor(Function() Logged().Contains("opened " & Path.GetDirectoryName(row.Text) & "/" & vbLf)))
+        Next
+        Assert.True(window.Visible)
+    End Sub
+
+    <Fact>
     Public Sub O12_AboutAndTheUpdateCheckReportingANewerVersion()
         Assert.Equal({"About"}, Answering(DialogResult.OK, AddressOf window.ABoutToolStripMenuItem1.PerformClick))
         Dim newest As String = Path.Combine(Sandbox, "newest.txt")
@@ -207,5 +220,12 @@ Public Class OptimizerTests
         Dim order As SortOrder = window.ProgramsLvw.Sorting
         window.Sort()
         Assert.NotEqual(order, window.ProgramsLvw.Sorting)
+    End Sub
+
+    <Fact>
+    Public Sub O14_ContactUsOpensTheVendorPage()
+        window.ContactUsToolStripMenuItem.PerformClick()
+        Assert.True(WaitFor(Function() Logged().Contains("opened http://www.vendor-site.example/contact-us.html" & vbLf)))
+        Assert.True(window.Visible)
     End Sub
 End Class
