@@ -107,11 +107,10 @@ Public Class CompanionTests
     Public Sub N5_EndsAndReportsTheProcessesOfTheKillList()
         Make("Proc\victim.exe.xml")
         Shown().bttnClose.PerformClick()
-        For Each time As Integer In {1, 2}
+        For kill As Integer = 1 To 2
             Dim victim As Process = StartNamed("victim.exe")
             Assert.True(WaitFor(Function() victim.HasExited, 15))
-            Assert.True(WaitFor(Function() companion.Visible))
-            Assert.EndsWith(" AT " & victim.Id & " ID  Killed", companion.RTBMesages.Text)
+            Assert.True(WaitFor(Function() companion.Visible And companion.RTBMesages.Text.EndsWith(" AT " & victim.Id & " ID  Killed")))
             companion.bttnClose.PerformClick()
         Next
     End Sub
