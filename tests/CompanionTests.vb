@@ -213,22 +213,29 @@ Public Class CompanionTests
         Make("gamebooster.xml", "<data><aero>true</aero></data>")
         Make("procgmes\game.exe.txt")
         Make("procche\victim.exe.txt")
+        Make("procche\moved.exe.txt")
+        'Enough other game files that the processes seen over all of them pass 10000
+        For other As Integer = 1 To 10001 \ Process.GetProcesses().Length + 2
+            Make("procgmes\other" & other & ".exe.txt")
+        Next
         Dim game As Process = StartNamed("game.exe")
         Dim victim As Process = StartNamed("victim.exe")
+        Dim moved As Process = StartNamed("moved.exe")
         Shown()
-        Raise(companion, "Timer2_Tick_1")
-        Assert.True(victim.WaitForExit(5000))
+        Assert.Empty(Answering(DialogResult.OK, Sub() Raise(companion, "Timer2_Tick_1")))
+        Assert.True(victim.WaitForExit(5000) And moved.WaitForExit(5000))
         game.Refresh()
         Assert.Equal(ProcessPriorityClass.High, game.PriorityClass)
         Dim record As String = Path.Combine(Folder, "proc1", "victim.exe.xml")
         Assert.Contains(Path.Combine(Sandbox, "victim.exe"), IO.File.ReadAllText(record))
         Assert.True(WaitFor(Function() Logged().Contains("aero off")))
         MakeRecordingScript(Path.Combine(Sandbox, "victim.exe"), "")
+        IO.File.Delete(Path.Combine(Sandbox, "moved.exe"))
         game.Kill()
         game.WaitForExit()
         Raise(companion, "tmrStopTimer_Tick")
         Assert.True(WaitFor(Function() Logged().Contains("aero on") And Logged().Contains("started victim.exe")))
-        Assert.False(IO.File.Exists(record))
+        Assert.Empty(Directory.GetFiles(Path.Combine(Folder, "proc1")))
         Assert.True(companion.Timer2.Enabled)
     End Sub
 End Class

@@ -649,6 +649,8 @@ Public Class Main
         lblProRun.Text = ""
         Dim fileEntriess As String() = System.IO.Directory.GetFiles(Application.StartupPath + "\procgmes")
         For Each fileName In fileEntriess
+            ' The process index restarts for each file; processe holds 10001 entries.
+            counterr = 0
             Dim NamefileName As String
             NamefileName = System.IO.Path.GetFileNameWithoutExtension(fileName)
             'File name exists without extension.
@@ -801,9 +803,11 @@ Public Class Main
                             Case XmlNodeType.Element
                                 If readers.Name = "exepath" Then
 
-                                    ' Each saved exepath is started again and its record is
-                                    ' deleted, so proc1 is empty before the next boost begins.
-                                    System.Diagnostics.Process.Start(readers.ReadInnerXml.ToString())
+                                    ' Each saved exepath that still exists is started again, and
+                                    ' every record is deleted, so proc1 is empty before the next
+                                    ' boost begins. An empty or moved path is passed over.
+                                    Dim exepath As String = readers.ReadInnerXml.ToString()
+                                    If System.IO.File.Exists(exepath) Then System.Diagnostics.Process.Start(exepath)
 
                                 End If
                         End Select

@@ -59,6 +59,10 @@ Namespace System.Management
             End Select
         End Function
 
+        <Runtime.InteropServices.DllImport("libc")>
+        Private Shared Function readlink(ByVal path As String, ByVal buffer As Byte(), ByVal size As IntPtr) As IntPtr
+        End Function
+
         ''' <summary>
         ''' Caption is the executable's file name as Windows shows it; for a program run by mono it
         ''' is the assembly's file name taken from the command line.
@@ -74,8 +78,11 @@ Namespace System.Management
                 End Try
                 Dim path As String = Nothing
                 Try
-                    path = running.MainModule.FileName
-                    If IO.Path.GetFileName(path).StartsWith("mono") Then
+                    'The link /proc/ID/exe names the executable; MainModule would read every mapped file
+                    Dim target(4095) As Byte
+                    Dim length As Integer = readlink("/proc/" & running.Id & "/exe", target, New IntPtr(target.Length)).ToInt32()
+                    If length > 0 Then path = Text.Encoding.UTF8.GetString(target, 0, length)
+                    If path IsNot Nothing AndAlso IO.Path.GetFileName(path).StartsWith("mono") Then
                         For Each arg As String In File.ReadAllText("/proc/" & running.Id & "/cmdline").Split(ChrW(0))
                             If arg.EndsWith(".exe", StringComparison.OrdinalIgnoreCase) Then path = arg : Exit For
                         Next
