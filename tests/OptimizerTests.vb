@@ -133,9 +133,9 @@ Public Class OptimizerTests
         Sys_Optimizer_v1._0.My.MyProject.Forms.Settings.CheckBox1.Checked = True
         Dim before As Integer = Logged().Length
         Assert.Equal({"Restart Required"}, Run(Sub() Raise(window, "bttnCleanOther_Click"), DialogResult.No))
-        Assert.Equal("netsh winsock reset" & vbLf, Logged().Substring(before))
+        Assert.True(WaitFor(Function() Logged().Substring(before) = "netsh winsock reset" & vbLf))
         Assert.Equal({"Restart Required"}, Run(Sub() Raise(window, "bttnCleanOther_Click"), DialogResult.Yes))
-        Assert.EndsWith("netsh winsock reset" & vbLf & "shutdown -r" & vbLf, Logged())
+        Assert.True(WaitFor(Function() Logged().EndsWith("netsh winsock reset" & vbLf & "shutdown -r" & vbLf)))
     End Sub
 
     <Fact>
