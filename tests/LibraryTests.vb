@@ -16,6 +16,8 @@ Public Class LibraryTests
         Assert.Equal(temp, Cache.GetTempFilesWindows)
         'A 6.x kernel reads as Windows 7 or 8, so the Vista and later layout applies
         Assert.Contains(CStr(CheckOS.CheckUsingVersionNumber()), {"7", "8"})
+        'Versions compare as numbers: 6.10 and later rank above 6.2.9200
+        If Environment.OSVersion.Version >= New Version(6, 10) Then Assert.Equal("8", CheckOS.CheckUsingVersionNumber())
         Dim recent As String = RoamingData("Microsoft", "Windows", "Recent", "letter.lnk")
         Assert.Equal(Path.GetDirectoryName(recent), windowsfolders.WindowsRecent)
     End Sub

@@ -2,7 +2,7 @@ Public Class CheckOS
     'Check Os Using Os Version Number instead of Registry Check
     Public Shared Function CheckUsingVersionNumber()
         'Getting Window Os Version Number 
-        Dim tempvar As String = Environment.OSVersion.Version.ToString()
+        Dim tempvar As Version = Environment.OSVersion.Version
 
         'Windows Server 2008 R2 = 6.1
         'Windows Server 2008 =  6.0
@@ -16,15 +16,15 @@ Public Class CheckOS
         'Window 2000 = 5
 
         'check the version similar
-        If tempvar >= "6.2.9200" Then 'Windows 8
+        If tempvar >= New Version("6.2.9200") Then 'Windows 8
             ' Checks run from newest to oldest, so the first match wins. For example,
             ' "6.1.7601.65536" fails the "6.2.9200" test and returns "7".
             Return ("8")
-        ElseIf tempvar >= "6.1.7600" Then 'Windows 7
+        ElseIf tempvar >= New Version("6.1.7600") Then 'Windows 7
             Return ("7")
-        ElseIf tempvar >= "6.0" Then 'Windows Vista
+        ElseIf tempvar >= New Version("6.0") Then 'Windows Vista
             Return ("vista")
-        ElseIf tempvar >= "5.1" Then 'Windows xp
+        ElseIf tempvar >= New Version("5.1") Then 'Windows xp
             Return ("xp")
         Else
             ' Anything below 5.1 gets Nothing instead of a name.
