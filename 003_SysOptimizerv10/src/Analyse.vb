@@ -52,7 +52,7 @@ Public Class Analyse
             If Settings.chkIE.Checked = True And Cache.GetIEDtBses <> "" Then
                 lblScanStatus.Text = "Status : Scanning IE Dtbs..."
                 retrieval.IEDtBs(lstCleaner)
-                Progressbar1.Value = 71
+                Progressbar1.Value = 10
             End If
         Catch ex As Exception
             errormessage = errormessage + vbNewLine + "Error Occurred at : IEDt ( 404 or 405 or 201 ) " + ex.ToString
@@ -60,14 +60,15 @@ Public Class Analyse
         End Try
         'TmpFldr
         Try
-            ' Temp files go to the other-files list. This section records no error text and shows
-            ' no dialog when it fails.
+            ' Temp files go to the other-files list.
             If retrieval.GetTempDirectory() <> "" Then
                 lblScanStatus.Text = "Status : Scanning Temp Directory..."
                 retrieval.TempFiles(lstCleanerOtherfls)
                 Progressbar1.Value = 15
             End If
         Catch ex As Exception
+            errormessage = errormessage + vbNewLine + "Error Occurred at : TmpFldr " + ex.ToString
+            Crash_Box.ShowDialog()
         End Try
         'TmpWnDir ( 404 or 405 or 201 )
         Try

@@ -45,12 +45,12 @@ Public Class DeleteOthFls
             checklogs = Settings.ChkLog.Checked And WindowsItems.GetWindowsLog <> ""
             If checklogs = True Then
                 lblScanStatus.Text = "Status : Removing Windows Log Files..."
-                ' The Catch below is empty, so a failure in log removal is neither recorded in
-                ' errormessage nor shown.
                 removal.WindowsFiles.LogFiles()
                 ProgressBar1.PerformStep()
             End If
         Catch ex As Exception
+            errormessage = errormessage & vbNewLine & "Error Occurred at : WinLogs " & ex.ToString()
+            Crash_Box.ShowDialog()
         End Try
 #End Region
 #Region "DELETING WINDOWS RECENT ITEMS"

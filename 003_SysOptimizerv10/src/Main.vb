@@ -8,8 +8,9 @@ Imports System.Runtime.InteropServices
 
 Public Class Main
     ''' <summary>
-    ''' Orders rows by the text of one subitem column using String.Compare. Numbers compare as text,
-    ''' so "10" sorts before "9". A column index past an item's subitems throws.
+    ''' Orders rows by the text of one subitem column using String.Compare, reversed when the list's
+    ''' Sorting is Descending. Numbers compare as text, so "10" sorts before "9". A column index past
+    ''' an item's subitems throws.
     ''' </summary>
     Public Class listviewitemcomparer
         Implements IComparer
@@ -28,6 +29,7 @@ Public Class Main
             Dim returnVal As Integer = -1
             returnVal = [String].Compare(CType(x, ListViewItem).SubItems(col).Text, _
             CType(y, ListViewItem).SubItems(col).Text)
+            If CType(x, ListViewItem).ListView.Sorting = SortOrder.Descending Then returnVal = -returnVal
             Return returnVal
         End Function
     End Class
@@ -273,10 +275,10 @@ Public Class Main
 
         For i As Integer = 0 To lstCleaner.SelectedItems.Count - 1
             Dim Selectedfile As String = lstCleaner.SelectedItems(i).Text
-            ' The file name is removed from the item text to leave its folder. Example:
+            ' The file name at the end of the item text is removed to leave its folder. Example:
             ' "C:\Temp\a.tmp" becomes "C:\Temp\". Process.Start opens that folder through the
             ' shell.
-            System.Diagnostics.Process.Start(Selectedfile.Replace(IO.Path.GetFileName(lstCleaner.SelectedItems(i).Text), ""))
+            System.Diagnostics.Process.Start(Selectedfile.Remove(Selectedfile.Length - IO.Path.GetFileName(lstCleaner.SelectedItems(i).Text).Length))
         Next
 
     End Sub
@@ -286,7 +288,7 @@ Public Class Main
 
         For i As Integer = 0 To lstCleanerOtherfls.SelectedItems.Count - 1
             Dim Selectedfile As String = lstCleanerOtherfls.SelectedItems(i).Text
-            System.Diagnostics.Process.Start(Selectedfile.Replace(IO.Path.GetFileName(lstCleanerOtherfls.SelectedItems(i).Text), ""))
+            System.Diagnostics.Process.Start(Selectedfile.Remove(Selectedfile.Length - IO.Path.GetFileName(lstCleanerOtherfls.SelectedItems(i).Text).Length))
         Next
     End Sub
 #End Region
