@@ -2,9 +2,9 @@ Imports System.IO
 Imports System.Xml
 Public Class Main
     ''' <summary>
-    ''' Index into namesture in Timer2_Tick_1, raised by one for each game boost.
+    ''' Index into gameNames in Timer2_Tick, raised by one for each game boost.
     ''' </summary>
-    Dim ount As Object = 0
+    Dim gameIndex As Integer = 0
     Private Sub Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The companion stays up only when exactly one instance of one of the optimizer builds is
         ' running, or RunNot.txt sits beside the executable. Otherwise it shows a message, and End
@@ -177,32 +177,30 @@ Public Class Main
                     NamefileName = System.IO.Path.GetFileNameWithoutExtension(fileName)
                     'File name exists without extension.
                     Try
-                        Dim counter As Integer = 0
-                        Dim counter1 As Integer = 0
                         Dim processSearcher As Management.ManagementObjectSearcher = New Management.ManagementObjectSearcher("root\CIMV2", "SELECT * FROM Win32_Process")
                         For Each wmiProcess As Management.ManagementObject In processSearcher.Get
                             If wmiProcess.Item("Caption") <> "wininit.exe" And wmiProcess.Item("Caption") <> "winlogon.exe" And wmiProcess.Item("Caption") <> "System Idle Process" Then
                                 Select Case wmiProcess.Item("Caption")
                                     Case NamefileName
                                         Try
-                                            Dim execp As String = ""
+                                            Dim description As String = ""
                                             ' Visual Basic treats Nothing as equal to "", so a
-                                            ' process without a readable path leaves execp empty
-                                            ' and only the process ID is reported.
+                                            ' process without a readable path leaves description
+                                            ' empty and only the process ID is reported.
                                             If wmiProcess.Item("ExecutablePath") <> "" Then
                                                 If System.IO.File.Exists(wmiProcess.Item("ExecutablePath")) Then
-                                                    execp = FileVersionInfo.GetVersionInfo(wmiProcess.Item("ExecutablePath")).FileDescription
+                                                    description = FileVersionInfo.GetVersionInfo(wmiProcess.Item("ExecutablePath")).FileDescription
                                                 Else
-                                                    execp = wmiProcess.Item("Caption")
+                                                    description = wmiProcess.Item("Caption")
                                                 End If
                                             End If
-                                            Dim prid As Object = wmiProcess.Item("ProcessId")
+                                            Dim processId As Object = wmiProcess.Item("ProcessId")
                                             ' If the process has exited since the query,
                                             ' GetProcessById throws and the catch below reports
                                             ' it.
-                                            Dim proces As Process = Process.GetProcessById(prid)
+                                            Dim proces As Process = Process.GetProcessById(processId)
                                             proces.Kill()
-                                            stLiveTun(execp + " AT " & prid & " ID " & " Killed")
+                                            stLiveTun(description + " AT " & processId & " ID " & " Killed")
                                             ' Form changes run on the UI thread, as in stLiveTun.
                                             Me.Invoke(New MethodInvoker(Sub()
                                                 SysNoti.Icon = My.Resources.Notty_Info
@@ -296,23 +294,23 @@ Public Class Main
     ''' differs from timetoopt and timetooptdate is not today's date string.
     ''' </summary>
     Private Sub tmrTimToOptIni_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrTimToOptIni.Tick
-        Dim minte, houur
+        Dim minute, hour
         If My.Computer.Clock.LocalTime.Minute < 10 Then
-            minte = "0" & My.Computer.Clock.LocalTime.Minute
+            minute = "0" & My.Computer.Clock.LocalTime.Minute
         Else
-            minte = My.Computer.Clock.LocalTime.Minute
+            minute = My.Computer.Clock.LocalTime.Minute
         End If
         If My.Computer.Clock.LocalTime.Hour < 10 Then
-            houur = "0" & My.Computer.Clock.LocalTime.Hour
+            hour = "0" & My.Computer.Clock.LocalTime.Hour
         Else
-            houur = My.Computer.Clock.LocalTime.Hour
+            hour = My.Computer.Clock.LocalTime.Hour
         End If
 
         If lblTimToOptini.Text <> My.Settings.timetoopt Then
             ' Date.ToString follows the current culture, so timetooptdate has to be stored in that
             ' same format to match.
             If My.Settings.timetooptdate <> My.Computer.Clock.LocalTime.Date.ToString Then
-                If My.Settings.timetoopt = houur & ":" & minte Then
+                If My.Settings.timetoopt = hour & ":" & minute Then
                     tmrTimToOpt.Enabled = True
                 End If
             End If
@@ -321,7 +319,7 @@ Public Class Main
 
         ' Label2 uses " : " with spaces, so it is for display only and cannot be compared with
         ' timetoopt.
-        Label2.Text = houur & " : " & minte
+        Label2.Text = hour & " : " & minute
     End Sub
 
     ''' <summary>
@@ -468,7 +466,7 @@ Public Class Main
     ''' Red Brain stage 1, run every second. Firefox is checked before Chrome, so with both running
     ''' lblProc holds "firefox". An empty lblProc means no watched browser is running.
     ''' </summary>
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrRedStg1.Tick
+    Private Sub tmrRedStg1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrRedStg1.Tick
         If ProcessRunning("firefox") >= 1 Then
             lblProc.Text = "firefox"
             RTBRedBrain.Text = "Firefox Browser is running"
@@ -488,7 +486,7 @@ Public Class Main
     ''' saw has closed. With redbrainclean.xml present, cleaning starts on its own; without it, the
     ''' user gets a button to run the optimizer.
     ''' </summary>
-    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrRedStg2.Tick
+    Private Sub tmrRedStg2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrRedStg2.Tick
         If lblProc.Text <> "firefox" And lblProc.Text <> "chrome" Then
             If System.IO.File.Exists(Application.StartupPath + "\redbrainclean.xml") Then
                 ' The console is not started again when exactly one instance of it is already
@@ -614,14 +612,12 @@ Public Class Main
     ''' ended again, so programs started again while the game runs stay closed. The file
     ''' "name.exe.xml" gives the caption "name.exe".
     ''' </summary>
-    Private Sub Timer1_Tick_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim fileEntries As String() = System.IO.Directory.GetFiles(Application.StartupPath + "\proc1")
         For Each fileName In fileEntries
             Dim NamefileName As String
             NamefileName = System.IO.Path.GetFileNameWithoutExtension(fileName)
             'File name exists without extension.
-            Dim counter As Integer = 0
-            Dim counter1 As Integer = 0
             Dim processSearcher As Management.ManagementObjectSearcher = New Management.ManagementObjectSearcher("root\CIMV2", "SELECT * FROM Win32_Process")
             For Each wmiProcess As Management.ManagementObject In processSearcher.Get
                 If wmiProcess.Item("Caption") <> "wininit.exe" And wmiProcess.Item("Caption") <> "winlogon.exe" And wmiProcess.Item("Caption") <> "System Idle Process" Then
@@ -640,45 +636,41 @@ Public Class Main
     ''' "game.exe". On a match it ends every process listed in procche, disables itself and hands
     ''' over to tmrStopTimer, which undoes the boost when the game exits.
     ''' </summary>
-    Private Sub Timer2_Tick_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
-        Dim counter As Object() = New Object(10) {}
-        Dim counterr As Integer = 0
+    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
+        Dim processIndex As Integer = 0
         ''Main Processes Closer
         ''opengameprocess
 
         lblProRun.Text = ""
-        Dim fileEntriess As String() = System.IO.Directory.GetFiles(Application.StartupPath + "\procgmes")
-        For Each fileName In fileEntriess
-            ' The process index restarts for each file; processe holds 10001 entries.
-            counterr = 0
+        Dim fileEntries As String() = System.IO.Directory.GetFiles(Application.StartupPath + "\procgmes")
+        For Each fileName In fileEntries
+            ' The process index restarts for each file; captions holds 10001 entries.
+            processIndex = 0
             Dim NamefileName As String
             NamefileName = System.IO.Path.GetFileNameWithoutExtension(fileName)
             'File name exists without extension.
             Try
-                Dim counter1 As Integer = 0
-                Dim counterr1 As Integer = 0
-                Dim namesture(10000) As String
-                namesture(ount) = NamefileName
+                Dim gameNames(10000) As String
+                gameNames(gameIndex) = NamefileName
                 Dim processSearcher As Management.ManagementObjectSearcher = New Management.ManagementObjectSearcher("root\CIMV2", "SELECT * FROM Win32_Process")
                 For Each wmiProcess As Management.ManagementObject In processSearcher.Get
                     If wmiProcess.Item("Caption") <> "wininit.exe" And wmiProcess.Item("Caption") <> "winlogon.exe" And wmiProcess.Item("Caption") <> "System Idle Process" Then
-                        Dim processe(10000) As Object
-                        processe(counterr) = wmiProcess.Item("Caption")
-                        If processe(counterr) = namesture(ount) Then
+                        Dim captions(10000) As Object
+                        captions(processIndex) = wmiProcess.Item("Caption")
+                        If captions(processIndex) = gameNames(gameIndex) Then
                             ' lblProRun keeps the full caption, including ".exe". tmrStopTimer,
                             ' tmrLiveTuner_Tick and tmrRedGameBoost_Tick treat a non-empty value
                             ' as "a game is being boosted".
-                            lblProRun.Text = processe(counterr)
-                            Dim tex As String = lblProRun.Text
+                            lblProRun.Text = captions(processIndex)
+                            Dim gameName As String = lblProRun.Text
                             ' setHighPriority receives the name without ".exe", so "game.exe"
                             ' becomes "game".
-                            tex = tex.Replace(".exe", "")
-                            setHighPriority(tex)
+                            gameName = gameName.Replace(".exe", "")
+                            setHighPriority(gameName)
                             stLiveTun("Game executable is running closing all other process, services and aero")
                             lblSwi0.Text = 1
                             lblSwi1.Text = 0
 
-                            Dim cntr As Integer = 0
                             Dim processSearc As Management.ManagementObjectSearcher = New Management.ManagementObjectSearcher("root\CIMV2", "SELECT * FROM Win32_Process")
                             For Each process1 As Management.ManagementObject In processSearc.Get
 
@@ -689,7 +681,6 @@ Public Class Main
                                     If process1.Item("Caption") = System.IO.Path.GetFileNameWithoutExtension(fileNam) Then
                                         Dim pro As Process = Process.GetProcessById(process1.Item("ProcessId"))
                                         ''Writer
-                                        Dim settings As New XmlWriterSettings()
                                         Dim writer As XmlWriter
                                         writer = XmlWriter.Create(Application.StartupPath + "\proc1\" & process1.Item("Caption") & ".xml")
 
@@ -709,7 +700,7 @@ Public Class Main
                                     End If
                                 Next
                             Next
-                            ount += 1
+                            gameIndex += 1
                             If lblSwi1.Text = "0" Then
                                 Timer1.Enabled = True
                             End If
@@ -744,7 +735,7 @@ Public Class Main
                             tmrStopTimer.Enabled = True
                         End If
                     End If
-                    counterr += 1
+                    processIndex += 1
                 Next
             Catch ex As System.Exception
                 ' A failure on one procgmes entry is reported, and the loop moves on to the next
@@ -791,8 +782,8 @@ Public Class Main
                 lblSwi0.Text = 0
                 Timer1.Enabled = False
                 lblSwi1.Text = 1
-                Dim fileEntriessss As String() = System.IO.Directory.GetFiles(Application.StartupPath + "\proc1")
-                For Each fileName In fileEntriessss
+                Dim fileEntries As String() = System.IO.Directory.GetFiles(Application.StartupPath + "\proc1")
+                For Each fileName In fileEntries
 
 
                     '''''reader
