@@ -44,11 +44,11 @@ Public Class LibraryTests
         Dim settings As String = RoamingData("uTorrent", "settings.dat")
         Dim list As New ListView()
         retrieval.sizedother = 0
-        retrieval.ount = 0
+        retrieval.countother = 0
         retrieval.SoftwareCac.GetUtrrntOldFls(list)
         Assert.Equal({old}, list.Items.Cast(Of ListViewItem).Select(Function(r) r.Text))
         Assert.Equal(2.0, retrieval.sizedother)
-        Assert.Equal(1, retrieval.ount)
+        Assert.Equal(1, retrieval.countother)
         removal.SoftwareCac.RemUtrrntOldFls()
         Assert.False(File.Exists(old))
         Assert.True(File.Exists(settings))

@@ -9,7 +9,7 @@ Public Class Cache
         Return Path.Combine(LocalData, "Microsoft", "Windows", "Temporary Internet Files")
     End Function
 
-    Public Shared Function getInernetFiles() As String
+    Public Shared Function GetInternetFiles() As String
         Return Existing(InternetFilesFolder)
     End Function
 

@@ -81,7 +81,7 @@ Friend Module FileLists
 
     ''' <summary>
     ''' One row per file: File Name (full path), Type, Size. Browser items add to retrieval.sized and
-    ''' count, other files to retrieval.sizedother and ount.
+    ''' count, other files to retrieval.sizedother and countother.
     ''' </summary>
     Sub Fill(ByVal list As ListView, ByVal location As String, ByVal type As String, ByVal other As Boolean, Optional ByVal pattern As String = "*", Optional ByVal recursive As Boolean = True)
         For Each name As String In Find(location, pattern, recursive)
@@ -89,7 +89,7 @@ Friend Module FileLists
             list.Items.Add(New ListViewItem(New String() {name, type, SizeText(kb)}))
             If other Then
                 retrieval.sizedother += kb
-                retrieval.ount += 1
+                retrieval.countother += 1
             Else
                 retrieval.sized += kb
                 retrieval.count += 1

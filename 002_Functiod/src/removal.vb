@@ -21,7 +21,7 @@ Public Class removal
     End Sub
 
     Public Shared Sub InternetFiles()
-        Remove(Cache.getInernetFiles, "*", False)
+        Remove(Cache.GetInternetFiles, "*", False)
     End Sub
 
     Public Shared Sub IECookies()

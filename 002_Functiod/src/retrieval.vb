@@ -1,11 +1,11 @@
 ''' <summary>
 ''' The list fillers of the scan. Each adds one row per file found (File Name, Type, Size) to the
 ''' ListView it is given and adds the file's size in KB to sized (browser list) or sizedother
-''' (other-files list); count and ount count those rows.
+''' (other-files list); count and countother count those rows.
 ''' </summary>
 Public Class retrieval
     Public Shared count As Integer
-    Public Shared ount As Integer
+    Public Shared countother As Integer
     Public Shared sized As Double
     Public Shared sizedother As Double
 
@@ -14,7 +14,7 @@ Public Class retrieval
     End Function
 
     Public Shared Sub InternetFiles(ByVal list As ListView)
-        Fill(list, Cache.getInernetFiles, "Temporary Internet File", False, "*", False)
+        Fill(list, Cache.GetInternetFiles, "Temporary Internet File", False, "*", False)
     End Sub
 
     Public Shared Sub InternetExFiles(ByVal list As ListView)
@@ -55,7 +55,7 @@ Public Class retrieval
             Next
             list.Items.Add(New ListViewItem(New String() {folder, "Windows Temp Folder", SizeText(kb)}))
             sizedother += kb
-            ount += 1
+            countother += 1
         Next
     End Sub
 

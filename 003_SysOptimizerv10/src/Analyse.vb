@@ -21,7 +21,7 @@ Public Class Analyse
         lstCleanerOtherfls.Items.Clear()
         ' Totals are reset so sizes and counts from the previous scan do not add onto this one.
         retrieval.count = 0
-        retrieval.ount = 0
+        retrieval.countother = 0
         retrieval.sized = 0
         retrieval.sizedother = 0
         Progressbar1.Value = 0
@@ -33,7 +33,7 @@ Public Class Analyse
         Try
             ' VB's And evaluates both sides, so both cache path getters run even when the IE box
             ' is unchecked. An exception from them is caught by this section's Catch.
-            If Settings.chkIE.Checked = True And Cache.getInernetFiles <> "" And Cache.GetIEFiles <> "" Then
+            If Settings.chkIE.Checked = True And Cache.GetInternetFiles <> "" And Cache.GetIEFiles <> "" Then
                 lblScanStatus.Text = "Status : Scanning Internet Files..."
                 retrieval.InternetFiles(lstCleaner)
                 retrieval.InternetExFiles(lstCleaner)

@@ -11,7 +11,7 @@ Public Class Delete
     Public Shared errormessage As String
 
     'INTERNET EXPLORER
-    Shared Function a(ByVal lstCleaner As ListView, ByVal lblScanStatus As Label, ByVal ProgressBar1 As ProgressBar)
+    Shared Function DeleteInternetFiles(ByVal lstCleaner As ListView, ByVal lblScanStatus As Label, ByVal ProgressBar1 As ProgressBar)
         ProgressBar1.Value = 0
         ' The list is cleared at the start, so after a run it holds only the three completion
         ' lines added at the end.
@@ -22,9 +22,9 @@ Public Class Delete
             ' InStr returns a position or 0, and Or on two integers is nonzero when either match
             ' is found, so the Boolean is True on Windows 7 or Vista. LCase makes the match
             ' case-insensitive. On any other OS the RunDll32 calls are skipped.
-            Dim aa As Boolean = InStr(LCase(My.Computer.Info.OSFullName), "windows 7") Or InStr(LCase(My.Computer.Info.OSFullName), "vista")
+            Dim vistaOr7 As Boolean = InStr(LCase(My.Computer.Info.OSFullName), "windows 7") Or InStr(LCase(My.Computer.Info.OSFullName), "vista")
 
-            If aa Then
+            If vistaOr7 Then
 
                 lblScanStatus.Text = "Status: Removing Internet Explorer Items..."
 
@@ -217,9 +217,9 @@ Public Class Delete
 
 
 
-            ' Needs the IE box ticked and a non-empty path from getInernetFiles. The cookie path
+            ' Needs the IE box ticked and a non-empty path from GetInternetFiles. The cookie path
             ' alone does not enable this block.
-            If (My.Forms.Settings.chkIE.Checked = True And Not (getInernetFiles() = "")) Then
+            If (My.Forms.Settings.chkIE.Checked = True And Not (GetInternetFiles() = "")) Then
 
                 lblScanStatus.Text = "Status : Cleaning Internet Explorer Items..."
 

@@ -21,11 +21,7 @@ Public Class Main
         Public Sub New(ByVal column As Integer)
             col = column
         End Sub
-        ''' <summary>
-        ''' Shadows is needed here because this Compare implements IComparer.Compare for the
-        ''' ListView sorter.
-        ''' </summary>
-        Public Shadows Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements System.Collections.IComparer.Compare
+        Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements System.Collections.IComparer.Compare
             Dim returnVal As Integer = -1
             returnVal = [String].Compare(CType(x, ListViewItem).SubItems(col).Text, _
             CType(y, ListViewItem).SubItems(col).Text)
@@ -40,7 +36,7 @@ Public Class Main
     ''' (bttnClean), 3 (bttnCleanOther) and 5 (bttnKllPro). Keep each assignment ahead of its Show
     ''' call.
     ''' </summary>
-    Public Shared proce As Integer = 0
+    Public Shared progrMode As Integer = 0
     Private Declare Function SHEmptyRecycleBin Lib "shell32.dll" Alias "SHEmptyRecycleBinA" _
                                              (ByVal hWnd As Integer, _
                                              ByVal pszRootPath As String, _
@@ -50,7 +46,7 @@ Public Class Main
     Private Const SHERB_NOPROGRESSUI As Integer = &H2
     Private Const SHERB_NOSOUND As Integer = &H4
     Public Shared errormessage As String
-    Public Shared sizeed As Object
+    Public Shared sizeOnDisk As Object
 #End Region
 #Region "ExitToolStripMenuItem_Click"
     ''' <summary>
@@ -93,15 +89,11 @@ Public Class Main
     ''' case-sensitive. Example: A, B, A, A becomes A, B. The result is always False.
     ''' </summary>
     Public Function RemoveDuplicates(ByVal lstView As ListView) As Boolean
-        Dim removedItems, counter As Integer
         Dim added, newItem As ListViewItem
-        Dim itemCount As Integer = lstView.Items.Count
         ' The outer loop walks backwards, and only items after i are removed, so index i stays
         ' valid while the list shrinks.
         For i As Integer = lstView.Items.Count - 1 To 0 Step -1
             added = lstView.Items(i)
-
-            counter += 1
 
             ' The upper bound is evaluated once when the loop starts. Leaving the loop right after
             ' a removal stops j from indexing past the shortened list.
@@ -110,7 +102,6 @@ Public Class Main
 
                 If added.Text = newItem.Text Then
                     lstView.Items.Remove(newItem)
-                    removedItems += 1
                     Exit For
                 End If
             Next j
@@ -122,7 +113,7 @@ Public Class Main
 #End Region
 #Region "Perform Scan"
     Public Function PerformScan()
-        proce = 0
+        progrMode = 0
         Progr.Show()
         lblSzonDsk.Visible = True
         Return Nothing
@@ -140,7 +131,7 @@ Public Class Main
     End Sub
 #Region "CleanTempFilesToolStripMenuItem_Click"
     Private Sub CleanTempFilesToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CleanTempFilesToolStripMenuItem.Click
-        proce = 1
+        progrMode = 1
         Progr.Show()
     End Sub
 #End Region
@@ -312,12 +303,12 @@ Public Class Main
             OpenFilePathToolStripMenuItem.Enabled = False
         End If
     End Sub
-#Region "ToolStripButton5_Click"
+#Region "btrefresh_Click"
     ''' <summary>
     ''' The list is hidden while it is refilled. Sorting is cleared during the refill, and sortproc
     ''' applies column 0 again afterwards.
     ''' </summary>
-    Private Sub ToolStripButton5_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btrefresh.Click
+    Private Sub btrefresh_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btrefresh.Click
         lstProc.Visible = False
         lstProc.Sorting = SortOrder.None
         Processos.EnumerateProcess(lstProc, imgproc)
@@ -394,7 +385,6 @@ Public Class Main
     End Sub
 #End Region
 #Region "Panel1_MouseClick"
-#Region "Panel1_MouseClick"
     ''' <summary>
     ''' When showing, the list appears only if it has items, while the label still reads "Hide
     ''' details". Hiding resets all three detail labels and shows Panel2 again.
@@ -417,7 +407,6 @@ Public Class Main
             lblTogPro.Text = "Show details"
         End If
     End Sub
-#End Region
 #End Region
 #Region "Panel1_MouseEnter"
     Private Sub Panel1_MouseEnter(ByVal sender As Object, ByVal e As EventArgs) Handles Panel1.MouseEnter
@@ -464,7 +453,7 @@ Public Class Main
 #Region "bttnClean_Click"
     Private Sub bttnClean_Click(ByVal sender As Object, ByVal e As EventArgs) Handles bttnClean.Click
 
-        proce = 2
+        progrMode = 2
         Progr.Show()
         lblItems.Visible = False
         lblSzonDsk.Visible = False
@@ -473,7 +462,7 @@ Public Class Main
 #End Region
 #Region "bttnCleanOther_Click"
     Private Sub bttnCleanOther_Click(ByVal sender As Object, ByVal e As EventArgs) Handles bttnCleanOther.Click
-        proce = 3
+        progrMode = 3
         Progr.Show()
         lblscanitemsoth.Visible = False
         lblscansizeoth.Visible = False
@@ -481,7 +470,7 @@ Public Class Main
 #End Region
 #Region "Button1_Click"
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs)
-        proce = 1
+        progrMode = 1
         Progr.Show()
     End Sub
 #End Region
@@ -514,7 +503,7 @@ Public Class Main
 #End Region
 #Region "bttnKllPro_Click"
     Private Sub bttnKllPro_Click(ByVal sender As Object, ByVal e As EventArgs) Handles bttnKllPro.Click
-        proce = 5
+        progrMode = 5
         Progr.Show()
         lblUnWanProc.Visible = False
     End Sub
@@ -655,7 +644,7 @@ Public Class Main
     End Sub
 
     Private Sub ToolStripButton7_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButton7.Click
-        proce = 1
+        progrMode = 1
         Progr.Show()
     End Sub
 

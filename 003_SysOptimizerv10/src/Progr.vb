@@ -10,10 +10,10 @@ Public Class Progr
 
         items = Main.lstCleanerOtherfls.Items.Count + Main.lstCleaner.Items.Count
 
-        ' Main.proce picks the job: 0 scan, 1 clean both lists and stop processes, 2 and 3 clean
+        ' Main.progrMode picks the job: 0 scan, 1 clean both lists and stop processes, 2 and 3 clean
         ' one list each, 5 stop processes only. Any other value does nothing and never closes this
         ' window, which has no control box.
-        If Main.proce = 0 Then
+        If Main.progrMode = 0 Then
 
             Call Analyse.ScanForItem(Main.lstCleaner, ProgressBar1, Main.lstCleanerOtherfls, lblScanStatus)
 
@@ -58,13 +58,11 @@ Public Class Progr
             'Size
 
             Dim sizeother
-            Dim sizeotherbt As Integer
 
 
             ' One division by 1024 is shown as MB, so sizedother is taken as KB; for example
             ' 2,097,152 gives 2048 MB, which goes past 1024 and is shown as 2 GB.
             sizeother = Math.Round(Functiod.retrieval.sizedother / 1024, 2)
-            sizeotherbt = Functiod.retrieval.sizedother
 
             ' This uses > while the size below uses >=, so exactly 1024 MB stays "1024 MB" here
             ' but shows as "1 GB" there.
@@ -76,24 +74,24 @@ Public Class Progr
                 Main.lblscansizeoth.Text = "Size on Disk : " & sizeother & " MB"
             End If
 
-            Main.sizeed = Math.Round(Functiod.retrieval.sized / 1024, 2)
+            Main.sizeOnDisk = Math.Round(Functiod.retrieval.sized / 1024, 2)
 
-            If Main.sizeed >= 1024 Then
-                Main.sizeed = Math.Round(Functiod.retrieval.sized / 1024 / 1024, 2)
-                Main.lblSzonDsk.Text = "Size on Disk : " & Main.sizeed & " GB"
+            If Main.sizeOnDisk >= 1024 Then
+                Main.sizeOnDisk = Math.Round(Functiod.retrieval.sized / 1024 / 1024, 2)
+                Main.lblSzonDsk.Text = "Size on Disk : " & Main.sizeOnDisk & " GB"
             Else
-                Main.sizeed = Math.Round(Functiod.retrieval.sized / 1024, 2)
-                Main.lblSzonDsk.Text = "Size on Disk : " & Main.sizeed & " MB"
+                Main.sizeOnDisk = Math.Round(Functiod.retrieval.sized / 1024, 2)
+                Main.lblSzonDsk.Text = "Size on Disk : " & Main.sizeOnDisk & " MB"
             End If
 
             ' All work runs inside Shown, so the window closes itself as soon as it finishes.
             Me.Close()
 
-        ElseIf Main.proce = 1 Then
+        ElseIf Main.progrMode = 1 Then
 
             'Actualy Deleting Temp Files
 
-            Call Delete.a(Main.lstCleaner, lblScanStatus, ProgressBar1)
+            Call Delete.DeleteInternetFiles(Main.lstCleaner, lblScanStatus, ProgressBar1)
 
             Call DeleteOthFls.DeleteOtherFiles(ProgressBar1, lblScanStatus, Main.lstCleanerOtherfls)
 
@@ -132,20 +130,20 @@ Public Class Progr
             'Optimization completed  
             Me.Close()
 
-        ElseIf Main.proce = 2 Then
+        ElseIf Main.progrMode = 2 Then
 
-            Delete.a(Main.lstCleaner, lblScanStatus, ProgressBar1)
+            Delete.DeleteInternetFiles(Main.lstCleaner, lblScanStatus, ProgressBar1)
             Main.lstCleaner.Visible = False
             Main.Panel2.Visible = True
             Me.Close()
 
-        ElseIf Main.proce = 3 Then
+        ElseIf Main.progrMode = 3 Then
 
             DeleteOthFls.DeleteOtherFiles(ProgressBar1, lblScanStatus, Main.lstCleanerOtherfls)
             Main.lstCleanerOtherfls.Visible = False
             Me.Close()
 
-        ElseIf Main.proce = 5 Then
+        ElseIf Main.progrMode = 5 Then
             ' The bar is set before each stop call, so it shows which step is running.
             ProgressBar1.Value = 50
 
