@@ -29,9 +29,9 @@ Public Class Delete
                 lblScanStatus.Text = "Status: Removing Internet Explorer Items..."
 
                 ' Shell does not wait by default, so both commands start without waiting for the
-                ' previous one to finish. Style 2 runs them minimized with focus.
-                Shell("RunDll32.exe InetCpl.cpl,ClearMyTracksByProcess 255", 2)
-                Shell("RunDll32.exe InetCpl.cpl,ClearMyTracksByProcess 8", 2)
+                ' previous one to finish.
+                Shell("RunDll32.exe InetCpl.cpl,ClearMyTracksByProcess 255", AppWinStyle.MinimizedFocus)
+                Shell("RunDll32.exe InetCpl.cpl,ClearMyTracksByProcess 8", AppWinStyle.MinimizedFocus)
 
             Else
 

@@ -233,12 +233,12 @@ Public Class Main
             Dim response As MsgBoxResult = MsgBox("Are you sure you want to uninstall this software ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
             If response = MsgBoxResult.Yes Then
 
-                Dim x As Object = cpinfo.getOsBitness
-                If (x) = ("32") Then
+                Dim bitness As Object = cpinfo.getOsBitness
+                If (bitness) = ("32") Then
 
                     Softwares.UninstallSoftwares(ProgramsLvw)
 
-                ElseIf (x = "64") Then
+                ElseIf (bitness = "64") Then
 
                     Softwares.UninstallSoftwares64bit(ProgramsLvw)
 
@@ -341,18 +341,18 @@ Public Class Main
     ''' below.
     ''' </summary>
     Private Sub Main_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
-        Dim x As Object = cpinfo.getOsBitness
+        Dim bitness As Object = cpinfo.getOsBitness
 
         If cpinfo.apionSysbitness Then
             Crash_Box.ShowDialog()
         End If
-        ' x is compared as text. Only "32" and "64" select a bitness-specific lister and run
+        ' bitness is compared as text. Only "32" and "64" select a bitness-specific lister and run
         ' RemoveDuplicates. Any other value fills the list without deduplication.
-        If (x) = ("32") Then
+        If (bitness) = ("32") Then
             ProgramsLvw.Items.Clear()
             Softwares.GetInstalledPrograms(ProgramsLvw)
             RemoveDuplicates(ProgramsLvw)
-        ElseIf (x = "64") Then
+        ElseIf (bitness = "64") Then
             ProgramsLvw.Items.Clear()
             Softwares.GetInstalledProgramson64bit(ProgramsLvw)
             RemoveDuplicates(ProgramsLvw)
@@ -602,17 +602,17 @@ Public Class Main
 #End Region
 #Region "ToolStripButton2_Click"
     Private Sub ToolStripButton2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButton2.Click
-        Dim x As Object = cpinfo.getOsBitness
+        Dim bitness As Object = cpinfo.getOsBitness
         ' Sorting is cleared before the list is refilled, and Sort() applies column 0 afterwards.
         ProgramsLvw.Sorting = SortOrder.None
-        If (x) = ("32") Then
+        If (bitness) = ("32") Then
 
             ProgramsLvw.Items.Clear()
 
             Softwares.GetInstalledPrograms(ProgramsLvw)
             RemoveDuplicates(ProgramsLvw)
 
-        ElseIf (x = "64") Then
+        ElseIf (bitness = "64") Then
 
             ProgramsLvw.Items.Clear()
             Softwares.GetInstalledProgramson64bit(ProgramsLvw)
