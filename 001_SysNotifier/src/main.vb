@@ -721,7 +721,7 @@ Public Class Main
                                         Case XmlNodeType.Element
                                             If reader.Name = "aero" Then
 
-                                                material = reader.ReadInnerXml.ToString()
+                                                material = reader.ReadInnerXml
 
                                             End If
                                     End Select
@@ -768,7 +768,7 @@ Public Class Main
                             Case XmlNodeType.Element
                                 If reader.Name = "aero" Then
 
-                                    material = reader.ReadInnerXml.ToString()
+                                    material = reader.ReadInnerXml
 
                                 End If
                         End Select
@@ -797,7 +797,7 @@ Public Class Main
                                     ' Each saved exepath that still exists is started again, and
                                     ' every record is deleted, so proc1 is empty before the next
                                     ' boost begins. An empty or moved path is passed over.
-                                    Dim exepath As String = readers.ReadInnerXml.ToString()
+                                    Dim exepath As String = readers.ReadInnerXml
                                     If System.IO.File.Exists(exepath) Then System.Diagnostics.Process.Start(exepath)
 
                                 End If
