@@ -671,14 +671,14 @@ Public Class Main
                             lblSwi0.Text = 1
                             lblSwi1.Text = 0
 
-                            Dim processSearc As Management.ManagementObjectSearcher = New Management.ManagementObjectSearcher("root\CIMV2", "SELECT * FROM Win32_Process")
-                            For Each process1 As Management.ManagementObject In processSearc.Get
+                            Dim closeSearcher As Management.ManagementObjectSearcher = New Management.ManagementObjectSearcher("root\CIMV2", "SELECT * FROM Win32_Process")
+                            For Each process1 As Management.ManagementObject In closeSearcher.Get
 
                                 ' Each file name in procche, minus its extension, names a
                                 ' background process to end while the game runs.
-                                Dim fileEntr As String() = System.IO.Directory.GetFiles(Application.StartupPath + "\procche")
-                                For Each fileNam In fileEntr
-                                    If process1.Item("Caption") = System.IO.Path.GetFileNameWithoutExtension(fileNam) Then
+                                Dim closeFiles As String() = System.IO.Directory.GetFiles(Application.StartupPath + "\procche")
+                                For Each closeFile In closeFiles
+                                    If process1.Item("Caption") = System.IO.Path.GetFileNameWithoutExtension(closeFile) Then
                                         Dim pro As Process = Process.GetProcessById(process1.Item("ProcessId"))
                                         ''Writer
                                         Dim writer As XmlWriter

@@ -343,7 +343,7 @@ Public Class Main
     Private Sub Main_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
         Dim bitness As Object = cpinfo.getOsBitness
 
-        If cpinfo.apionSysbitness Then
+        If cpinfo.bitnessFailed Then
             Crash_Box.ShowDialog()
         End If
         ' bitness is compared as text. Only "32" and "64" select a bitness-specific lister and run
